@@ -1,3 +1,4 @@
+Imports System.IO
 Imports Xunit
 
 Public Class Form1Tests
@@ -105,5 +106,27 @@ Public Class Form1Tests
             Assert.True(form.Visible)
             Assert.Empty(form.ListView1.Items)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub TailoringOffersAnUpdateAndReportsAnUnreadableLocation()
+        Dim deployment As String = Path.Combine(Path.GetDirectoryName(GetType(Form1).Assembly.Location), "deployment.txt")
+        Dim updates As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "TOLCalculator.updates")).FullName
+        File.WriteAllText(Path.Combine(updates, "deployment.txt"), "version=2.0" & vbLf & "updatelocation=" & updates)
+        File.WriteAllText(Path.Combine(updates, "new.txt"), "")
+        Try
+            Using form As Form1 = StartForm()
+                File.WriteAllText(deployment, "version=1.0" & vbLf & "updatelocation=" & updates)
+                Assert.Equal({"Update Available: An update is available. Would you like to update the application now?"}, Messages(AddressOf form.Tailoring_btn.PerformClick))
+                Assert.False(File.Exists(Path.Combine(Path.GetDirectoryName(deployment), "new.txt")))
+                Assert.Equal("Tailoring", form.Label3.Text)
+
+                File.WriteAllText(deployment, "version=1.0" & vbLf & "updatelocation=" & Path.Combine(updates, "missing"))
+                Assert.StartsWith(": The new version of the application cannot be downloaded at this time.", Assert.Single(Messages(AddressOf form.Tailoring_btn.PerformClick)))
+            End Using
+        Finally
+            File.Delete(deployment)
+            Directory.Delete(updates, True)
+        End Try
     End Sub
 End Class

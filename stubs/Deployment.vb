@@ -46,9 +46,7 @@ Namespace Global.System.Deployment.Application
             Dim offered As Dictionary(Of String, String)
             Try
                 offered = ReadSettings(Path.Combine(UpdateLocation, DeploymentFile))
-            Catch ex As IOException
-                Throw New DeploymentDownloadException("Cannot read the update location " & UpdateLocation & ": " & ex.Message, ex)
-            Catch ex As UnauthorizedAccessException
+            Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
                 Throw New DeploymentDownloadException("Cannot read the update location " & UpdateLocation & ": " & ex.Message, ex)
             End Try
 
@@ -70,9 +68,7 @@ Namespace Global.System.Deployment.Application
                     File.Copy(source, target & ".new", True)
                     File.Delete(target)
                     File.Move(target & ".new", target)
-                Catch ex As IOException
-                    Throw New DeploymentDownloadException("Cannot copy " & source & ": " & ex.Message, ex)
-                Catch ex As UnauthorizedAccessException
+                Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException
                     Throw New DeploymentDownloadException("Cannot copy " & source & ": " & ex.Message, ex)
                 End Try
             Next

@@ -36,7 +36,7 @@ Public Class Form1
                 ' A resource is listed only when its amount is not "0".
                 If row.Cells(cnt).Value.ToString <> "0" Then
                     'Multiplies the quantity in the text box by the amount in the cell of this column
-                    Dim amount As String = TextBox1.Text.ToString * Val(row.Cells(cnt).Value.ToString)
+                    Dim amount As String = Val(TextBox1.Text) * Val(row.Cells(cnt).Value.ToString)
                     'Adds the amount together with the name of the resource (the column header)
                     ListBox1.Items.Add("You will need " & amount & " " & (DataGridView1.Columns(CInt(cnt)).HeaderText))
                 End If
@@ -45,7 +45,7 @@ Public Class Form1
         'Output in the Listbox
         ListBox1.Items.Add("")
         ' Quantity times yield, e.g. a quantity of 5 with 2 in column 3 gives "To make 10 ...s."
-        ListBox1.Items.Add("To make " & TextBox1.Text * (CDbl(row.Cells(3).Value.ToString)) & " " & ComboBox1.Text & "s.")
+        ListBox1.Items.Add("To make " & Val(TextBox1.Text) * (CDbl(row.Cells(3).Value.ToString)) & " " & ComboBox1.Text & "s.")
         ListBox1.Items.Add("And you must be level " & row.Cells(1).Value.ToString)
         ListBox1.Items.Add("To make it by " & row.Cells(2).Value.ToString)
         ListBox1.Items.Add("")

@@ -40,6 +40,9 @@ Public Class Form1Tests
             form.TextBox1.Text = "3"
             form.Button1.PerformClick()
             Assert.Equal({"You will need 6 Iron Ore", "You will need 3 Coal", "", "To make 12 Horseshoes.", "And you must be level 3", "To make it by Anvil", ""}, form.ListBox1.Items.Cast(Of String))
+            form.TextBox1.Text = ""
+            form.Button1.PerformClick()
+            Assert.Equal({"You will need 0 Iron Ore", "You will need 0 Coal", "", "To make 0 Horseshoes."}, form.ListBox1.Items.Cast(Of String).Take(4))
         End Using
     End Sub
 

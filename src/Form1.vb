@@ -278,7 +278,7 @@ Public Class Form1
         TextBox1.SelectAll()
     End Sub
 
-    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Carpentry_btn.Click
+    Private Sub Carpentry_btn_Click(sender As Object, e As EventArgs) Handles Carpentry_btn.Click
         ListBox1.Items.Clear()
         pSelection = "Carpentry"
         LoadData()
@@ -359,14 +359,14 @@ Public Class Form1
         Panel3.Visible = False
     End Sub
 
-    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Cooking_btn.Click
+    Private Sub Cooking_btn_Click(sender As Object, e As EventArgs) Handles Cooking_btn.Click
         ListBox1.Items.Clear()
         pSelection = "Cooking"
         LoadData()
         Label3.Text = "Cooking"
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Tailoring_btn.Click
+    Private Sub CheckForUpdate_Click(sender As Object, e As EventArgs) Handles Tailoring_btn.Click
         InstallUpdateSyncWithInfo()
     End Sub
 
@@ -375,7 +375,7 @@ Public Class Form1
         Panel2.Visible = False
     End Sub
 
-    Private Sub Button4_Click_1(sender As Object, e As EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Panel2.Visible = True
     End Sub
 

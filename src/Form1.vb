@@ -32,13 +32,13 @@ Public Class Form1
             Dim cnt As Byte
 
             'Variable cnt from 4 to the last Column Count -1
-            For cnt = 4 To CByte(DataGridView1.Columns.Count - 1)
+            For cnt = 4 To DataGridView1.Columns.Count - 1
                 ' A resource is listed only when its amount is not "0".
                 If row.Cells(cnt).Value.ToString <> "0" Then
                     'Multiplies the quantity in the text box by the amount in the cell of this column
                     Dim amount As String = Val(TextBox1.Text) * Val(row.Cells(cnt).Value.ToString)
                     'Adds the amount together with the name of the resource (the column header)
-                    ListBox1.Items.Add("You will need " & amount & " " & (DataGridView1.Columns(CInt(cnt)).HeaderText))
+                    ListBox1.Items.Add("You will need " & amount & " " & DataGridView1.Columns(cnt).HeaderText)
                 End If
             Next
         End If

@@ -157,7 +157,6 @@ Public Class Form1
         Dim fi As New FileInfo(assemblyInfo.Location)
         'Then be used in a string
         Dim absolute_pathexe As String = Path.Combine(fi.DirectoryName, "")
-        Dim relativePath = System.IO.Path.GetDirectoryName(assemblyInfo.CodeBase)
 
         'Error Handling For Loading Up the Data
         Try
@@ -171,7 +170,7 @@ Public Class Form1
 
             'Empty Content/Variable/Placeholder ds
             Dim ds As New DataTable
-            '1. Code to Fill the Table ds with the Values Previously Defined
+            'Code to Fill the Table ds with the Values Previously Defined
             da.Fill(ds)
             'Code that Defines that the Grid Data Source will be from the Table ds
             DataGridView1.DataSource = ds

@@ -45,7 +45,7 @@ Public Class Form1
         'Output in the Listbox
         ListBox1.Items.Add("")
         ' Quantity times yield, e.g. a quantity of 5 with 2 in column 3 gives "To make 10 ...s."
-        ListBox1.Items.Add("To make " & Val(TextBox1.Text) * (CDbl(row.Cells(3).Value.ToString)) & " " & ComboBox1.Text & "s.")
+        ListBox1.Items.Add("To make " & Val(TextBox1.Text) * CDbl(row.Cells(3).Value.ToString) & " " & ComboBox1.Text & "s.")
         ListBox1.Items.Add("And you must be level " & row.Cells(1).Value.ToString)
         ListBox1.Items.Add("To make it by " & row.Cells(2).Value.ToString)
         ListBox1.Items.Add("")
